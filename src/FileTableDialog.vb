@@ -14,8 +14,7 @@ Public Class FileTableDialog
     Private Sub RetryFT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RetryFT.Click
         ' Both boxes' text is passed as typed, unparsed; FTSectors starts empty and FTSleep starts
         ' at "0".
-        Dim tmp = Form1.readTable(FTSectors.Text, FTSleep.Text)
         ' Each retry replaces the whole shown table rather than appending to it.
-        TextBox1.Text = tmp
+        TextBox1.Text = Form1.readTable(FTSectors.Text, FTSleep.Text)
     End Sub
 End Class
